@@ -1,0 +1,14 @@
+Option Strict Off
+Option Explicit On
+Imports VB = Microsoft.VisualBasic
+Imports System.Drawing
+Imports System.Data.OleDb
+Imports System.Data.SqlClient
+
+Partial Public Class Form1
+	Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+	
+#End Region
+End Class
