@@ -307,7 +307,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub CheckBox3_CheckStateChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckStateChanged
+    Private Sub CheckBox3_CheckStateChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         ' Both branches must stay exact inverses, because positions are shifted from where the
         ' controls currently are. The designer layout is therefore the unchecked layout.
         If CheckBox3.Checked = True Then
@@ -329,13 +329,13 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckStateChanged
+    Private Sub CheckBox1_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         'amagar el 3r panell
         Panel3.Visible = Not CheckBox1.Checked
 
     End Sub
 
-    Private Sub CheckBox2_CheckStateChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckStateChanged
+    Private Sub CheckBox2_CheckStateChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         'amagar el 4 panell
         Panel4.Visible = Not CheckBox2.Checked
 
@@ -345,7 +345,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub CheckBox4_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckStateChanged
+    Private Sub CheckBox4_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
         'Amagar el primer panell i pujar els altres:
         If CheckBox4.Checked = True Then
             Panel2.Top = Panel2.Top - 88
