@@ -1,0 +1,83 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Base of the tests: each one works in a new working folder, where the program finds its
+''' config file and word list, opens Form1 as Sub Main does, raises the events that the form
+''' handles and answers every message box that opens, noting its caption.
+''' </summary>
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Protected Const Words As String = "c:\paraules.txt"
+    Protected Const Header As String = "DE" & vbTab & "Art" & vbTab & "Kat." & vbTab & "CA" & vbTab & "Art" & vbTab & "Coment1" & vbTab & "Coment2" & vbTab & "Nivell" & vbTab & vbTab & vbTab & "Data" & vbTab & "Usuari"
+    Protected ReadOnly Boxes As New List(Of String)
+    Protected Reply As String = "OK"
+    Protected F As Form1
+    Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly Before As String = Environment.CurrentDirectory
+    Private WithEvents Watch As New Timer With {.Interval = 50}
+
+    Protected Sub New()
+        Directory.CreateDirectory(Folder)
+        Environment.CurrentDirectory = Folder
+        Watch.Start()
+    End Sub
+
+    ''' <summary>Writes the config file in the order that the form's Load handler reads it.</summary>
+    Protected Shared Sub WriteConfig(Optional up As Integer = 1, Optional down As Integer = 2, Optional checks As String = "False False False False")
+        Dim dates = Enumerable.Range(1, 5).Select(Function(d) New Date(2026, 12, d, 9, 30, 0).ToString())
+        File.WriteAllLines("c:\targetesconfig.txt", {Words, up.ToString(), down.ToString(), "anna", "secret"}.Concat(checks.Split(" "c)).Concat(dates))
+    End Sub
+
+    ''' <summary>Writes the config and the word file (header line first) and opens the form.</summary>
+    Protected Function Open(ParamArray cards() As String) As Form1
+        WriteConfig()
+        If cards.Length > 0 Then File.WriteAllLines(Words, {Header}.Concat(cards))
+        Return Show()
+    End Function
+
+    Protected Function Show() As Form1
+        F = New Form1()
+        F.Show()
+        Application.DoEvents()
+        Return F
+    End Function
+
+    ''' <summary>A word-file line: DE word, article, category, CA word, article, notes, level.</summary>
+    Protected Shared Function Card(de As String, ca As String, level As Integer, Optional art As String = "", Optional cat As String = "Nom", Optional stamp As String = "03-12-2026 10:00:00") As String
+        Return String.Join(vbTab, de, art, cat, ca, "", "", "", level, "", "", stamp, "anna")
+    End Function
+
+    Protected Shared Function Lines() As String()
+        Return File.ReadAllLines(Words)
+    End Function
+
+    ''' <summary>Raises a control's event through its protected On... method, as Windows Forms does.</summary>
+    Protected Shared Sub Raise(c As Object, name As String, Optional e As EventArgs = Nothing)
+        c.GetType().GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {If(e, EventArgs.Empty)})
+    End Sub
+
+    Protected Shared Sub Click(c As Control)
+        Raise(c, "Click")
+    End Sub
+
+    Protected Shared Sub Key(c As Control, k As Keys)
+        Raise(c, "KeyUp", New KeyEventArgs(k))
+    End Sub
+
+    Private Sub Watch_Tick(sender As Object, e As EventArgs) Handles Watch.Tick
+        For Each box In Application.OpenForms.OfType(Of Form)().Where(Function(o) Not TypeOf o Is Form1).ToList()
+            Boxes.Add(box.Text)
+            box.Controls.OfType(Of Button)().First(Function(b) b.Text = Reply).PerformClick()
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Watch.Dispose()
+        If F IsNot Nothing Then F.Dispose()
+        Environment.CurrentDirectory = Before
+        Directory.Delete(Folder, True)
+    End Sub
+End Class
