@@ -27,7 +27,7 @@ Partial Public Class Form1
                     EsborrarCamps()
                 End If
             End If
-            TextBox3.Focus()
+            TextBox1.Focus()
         End If
     End Sub
 
