@@ -11,7 +11,7 @@ Partial Public Class Form1
         TResultats.Text = ""
         TextCerca = Trim(TCerca.Text)
         If CFlexibleCaracters.Checked Then
-            TextCerca = flexibleDe(TextCerca)
+            If RCa.Checked Then TextCerca = flexibleCa(TextCerca) Else TextCerca = flexibleDe(TextCerca)
         End If
         Do While Monleidor.Peek() >= 0
             Linia = Monleidor.ReadLine()
