@@ -14,14 +14,21 @@ Public MustInherit Class FormTest
     Protected Const Header As String = "DE" & vbTab & "Art" & vbTab & "Kat." & vbTab & "CA" & vbTab & "Art" & vbTab & "Coment1" & vbTab & "Coment2" & vbTab & "Nivell" & vbTab & vbTab & vbTab & "Data" & vbTab & "Usuari"
     Protected ReadOnly Boxes As New List(Of String)
     Protected Reply As String = "OK"
+    ''' <summary>How a box is answered: by default its Reply button is clicked.</summary>
+    Protected Answer As Action(Of Form)
     Protected F As Form1
     Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Private ReadOnly Before As String = Environment.CurrentDirectory
     Private WithEvents Watch As New Timer With {.Interval = 50}
+    Private Pending As Boolean
 
     Protected Sub New()
         Directory.CreateDirectory(Folder)
         Environment.CurrentDirectory = Folder
+        Answer = Sub(box)
+                     Dim b = box.Controls.OfType(Of Button)().FirstOrDefault(Function(c) c.Text = Reply)
+                     If b Is Nothing Then box.Close() Else b.PerformClick()
+                 End Sub
         Watch.Start()
     End Sub
 
@@ -45,9 +52,9 @@ Public MustInherit Class FormTest
         Return F
     End Function
 
-    ''' <summary>A word-file line: DE word, article, category, CA word, article, notes, level.</summary>
-    Protected Shared Function Card(de As String, ca As String, level As Integer, Optional art As String = "", Optional cat As String = "Nom", Optional stamp As String = "03-12-2026 10:00:00") As String
-        Return String.Join(vbTab, de, art, cat, ca, "", "", "", level, "", "", stamp, "anna")
+    ''' <summary>A word-file line, in the columns that Guardar writes.</summary>
+    Protected Shared Function Card(de As String, deArt As String, ca As String, caArt As String, level As Integer, Optional cat As String = "Nom", Optional deNote As String = "", Optional caNote As String = "", Optional stamp As String = "03-12-2026 10:00:00") As String
+        Return String.Join(vbTab, de, deArt, cat, ca, caArt, deNote, caNote, level, "", "", stamp, "anna")
     End Function
 
     Protected Shared Function Lines() As String()
@@ -67,11 +74,19 @@ Public MustInherit Class FormTest
         Raise(c, "KeyUp", New KeyEventArgs(k))
     End Sub
 
+    ''' <summary>
+    ''' Answers the newest box, once the tick has returned: a box that the answer opens in turn
+    ''' is then answered by a later tick.
+    ''' </summary>
     Private Sub Watch_Tick(sender As Object, e As EventArgs) Handles Watch.Tick
-        For Each box In Application.OpenForms.OfType(Of Form)().Where(Function(o) Not TypeOf o Is Form1).ToList()
-            Boxes.Add(box.Text)
-            box.Controls.OfType(Of Button)().First(Function(b) b.Text = Reply).PerformClick()
-        Next
+        Dim box = Application.OpenForms.OfType(Of Form)().LastOrDefault(Function(o) Not TypeOf o Is Form1)
+        If Pending OrElse box Is Nothing Then Return
+        Boxes.Add(box.Text)
+        Pending = True
+        box.BeginInvoke(Sub()
+                            Pending = False
+                            Answer(box)
+                        End Sub)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
