@@ -42,19 +42,16 @@ Public Class EntryTest
     <Fact>
     Public Sub LeavingAWordFieldTakesItsArticleAndGuessesTheCategory()
         Open()
-        For Each typed In {"die katze|Katze|die|Nom", "r baum|Baum|der|Nom", "pl. leute|Leute|pl.|Nom", "gehen|gehen||Verb", "schnell|schnell||"}
-            Dim want = typed.Split("|"c)
-            Click(F.BBorrar)
-            F.TextBox1.Text = want(0)
-            Raise(F.TextBox1, "LostFocus")
-            Assert.Equal(want.Skip(1), {F.TextBox1.Text, F.ListBoxDE.Text, F.ListBoxCategoria.Text})
-        Next
-        For Each typed In {"la casa|casa|la|", "els gats|gats|els|", "cantar|cantar||Verb", "ou|ou||"}
-            Dim want = typed.Split("|"c)
-            Click(F.BBorrar)
-            F.TextBox3.Text = want(0)
-            Raise(F.TextBox3, "LostFocus")
-            Assert.Equal(want.Skip(1), {F.TextBox3.Text, F.ListBoxCA.Text, F.ListBoxCategoria.Text})
+        Dim german = {"die katze|Katze|die|Nom", "r baum|Baum|der|Nom", "pl. leute|Leute|pl.|Nom", "gehen|gehen||Verb", "schnell|schnell||"}
+        Dim catalan = {"la casa|casa|la|", "els gats|gats|els|", "cantar|cantar||Verb", "ou|ou||"}
+        For Each side In {(F.TextBox1, F.ListBoxDE, german), (F.TextBox3, F.ListBoxCA, catalan)}
+            For Each typed In side.Item3
+                Dim want = typed.Split("|"c)
+                Click(F.BBorrar)
+                side.Item1.Text = want(0)
+                Raise(side.Item1, "LostFocus")
+                Assert.Equal(want.Skip(1), {side.Item1.Text, side.Item2.Text, F.ListBoxCategoria.Text})
+            Next
         Next
         ' A chosen category is kept, and an article makes the first key typed a capital.
         F.ListBoxCategoria.SelectedIndex = 2
