@@ -39,18 +39,17 @@ Public MustInherit Class FormTest
     End Sub
 
     ''' <summary>Writes the config and the word file (header line first) and opens the form.</summary>
-    Protected Function Open(ParamArray cards() As String) As Form1
+    Protected Sub Open(ParamArray cards() As String)
         WriteConfig()
         If cards.Length > 0 Then File.WriteAllLines(Words, {Header}.Concat(cards))
-        Return Show()
-    End Function
+        Show()
+    End Sub
 
-    Protected Function Show() As Form1
+    Protected Sub Show()
         F = New Form1()
         F.Show()
         Application.DoEvents()
-        Return F
-    End Function
+    End Sub
 
     ''' <summary>A word-file line, in the columns that Guardar writes.</summary>
     Protected Shared Function Card(de As String, deArt As String, ca As String, caArt As String, level As Integer, Optional cat As String = "Nom", Optional deNote As String = "", Optional caNote As String = "", Optional stamp As String = "03-12-2026 10:00:00") As String
