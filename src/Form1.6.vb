@@ -143,7 +143,9 @@ Partial Public Class Form1
                 MsgBox("Aquesta paraula ja estava a l'últim nivell.", MsgBoxStyle.Information, "Felicitats !")
             Else
                 Modificar(True)
-                gTargetaActual(gNivell) = gTargetaActual(gNivell) + (gNAlternatives + 1)
+                ' Modificar left the counter gNAlternatives past the answered card, and the
+                ' answered cards have left this level, so the next card now stands at its position.
+                gTargetaActual(gNivell) = gTargetaActual(gNivell) - gNAlternatives
 
                 SeguentTargeta()
             End If
@@ -163,7 +165,7 @@ Partial Public Class Form1
                 MsgBox("Aquesta paraula ja estava al primer nivell.", MsgBoxStyle.Information, "Malament !")
             Else
                 Modificar(False)
-                gTargetaActual(gNivell) = gTargetaActual(gNivell) + (gNAlternatives + 1)
+                gTargetaActual(gNivell) = gTargetaActual(gNivell) - gNAlternatives
 
                 SeguentTargeta()
             End If

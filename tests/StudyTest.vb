@@ -67,23 +67,25 @@ Public Class StudyTest
 
     <Fact>
     Public Sub SiAndNoMoveTheCardAndStopAtTheFirstAndLastLevels()
-        Dim haus = Card("Haus", "das", "casa", "la", 1), baum = Card("Baum", "der", "arbre", "el", 1), hund = Card("Hund", "der", "gos", "el", 5)
-        Open(haus, baum, hund)
+        Dim haus = Card("Haus", "das", "casa", "la", 1), baum = Card("Baum", "der", "arbre", "el", 1), katze = Card("Katze", "die", "gat", "el", 1), hund = Card("Hund", "der", "gos", "el", 5)
+        Open(haus, baum, katze, hund)
         F.TabControl1.SelectedIndex = 3
         Click(F.BNivell1)
         Dim before = File.ReadAllText(Words)
         Click(F.BSi)
-        Assert.Equal({Header, haus.Replace(vbTab & "1" & vbTab, vbTab & "2" & vbTab), baum, hund}, Lines())
+        Assert.Equal({Header, haus.Replace(vbTab & "1" & vbTab, vbTab & "2" & vbTab), baum, katze, hund}, Lines())
         Assert.Equal(before, File.ReadAllText(Words & ".tmp2.txt"))
-        Assert.Equal("der Baum|el arbre|1 / 1", Shown())
+        Assert.Equal("der Baum|el arbre|1 / 2", Shown())
 
         before = File.ReadAllText(Words)
         Click(F.BNo)
         Assert.Equal({"Malament !"}, Boxes)
         Assert.Equal(before, File.ReadAllText(Words))
         Click(F.BSi)
+        Assert.Equal("die Katze|el gat|1 / 1", Shown())
+        Click(F.BSi)
         Assert.Equal(3, F.TabControl1.SelectedIndex)
-        Assert.Equal("0 2 0 0 1", Counts())
+        Assert.Equal("0 3 0 0 1", Counts())
 
         Click(F.BNivell5)
         before = File.ReadAllText(Words)
