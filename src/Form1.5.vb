@@ -177,7 +177,7 @@ Partial Public Class Form1
             ' picks category 0. Otherwise a word ending in "en" picks category 1.
             If Mid(TextBox1.Text, 1, 1) = UCase(Mid(TextBox1.Text, 1, 1)) Then
                 ListBoxCategoria.SelectedIndex = 0
-            ElseIf Mid(TextBox1.Text, Len(TextBox1.Text) - 1, 2) = "en" Then
+            ElseIf Microsoft.VisualBasic.Right(TextBox1.Text, 2) = "en" Then
                 ListBoxCategoria.SelectedIndex = 1
             End If
         End If

@@ -127,6 +127,8 @@ Partial Public Class Form1
             System.IO.File.Move(TextBoxConfig0.Text & ".tmp.txt", TextBoxConfig0.Text)
 
         Catch ex As Exception
+            If Not Sr Is Nothing Then Sr.Close()
+            If Not Sw Is Nothing Then Sw.Close()
             Beep()
             MsgBox("Error amb el fitxer de la base de Dades.")
         End Try
@@ -416,7 +418,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub BDesfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BDesfer.Click
-        Dim Sr As System.IO.StreamReader = System.IO.File.OpenText(TextBoxConfig0.Text)
+        Dim Sr As System.IO.StreamReader
         Dim Sw As System.IO.StreamWriter
         Dim TextLinia As String
         Dim ar() As String
@@ -427,6 +429,7 @@ Partial Public Class Form1
 
         'Fixar els camps i el nivell sense guardar
         Try
+            Sr = System.IO.File.OpenText(TextBoxConfig0.Text)
             'L'última targeta :
             Sw = System.IO.File.CreateText(TextBoxConfig0.Text & ".tmp.txt")
 
@@ -464,8 +467,8 @@ Partial Public Class Form1
 
         Catch ex As Exception
             MsgBox("No es pot recuperar l'ultima targeta enregistrada", , "Desfer:")
-            Sr.Close()
-            Sw.Close()
+            If Not Sr Is Nothing Then Sr.Close()
+            If Not Sw Is Nothing Then Sw.Close()
         End Try
 
     End Sub
@@ -503,6 +506,7 @@ Partial Public Class Form1
 
             Sr.Close()
         Catch ex As Exception
+            If Not Sr Is Nothing Then Sr.Close()
             gDataNivell(0) = Now
             gDataNivell(1) = Now
             gDataNivell(2) = Now
@@ -567,9 +571,10 @@ Partial Public Class Form1
     Public Function afegirResultat(ByVal Resultat As String)
         Dim R() As String
 
-        ' The line needs at least seven tab-separated fields, otherwise indexing fails. Articles
+        ' A line with fewer than seven tab-separated fields gets the missing ones empty. Articles
         ' get a trailing space and notes go in brackets.
         R = Split(Resultat, vbTab)
+        If UBound(R) < 6 Then ReDim Preserve R(6)
 
         R(1) = Trim(R(1))
         If R(1) <> "" Then R(1) = R(1) & " "

@@ -6,7 +6,14 @@ Partial Public Class Form1
     Private Sub BCerca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCerca.Click
         ' The word-list path comes from TextBoxConfig0. The reader is closed only after the loop
         ' ends.
-        Dim Monleidor As StreamReader = System.IO.File.OpenText(TextBoxConfig0.Text)
+        Dim Monleidor As StreamReader
+        Try
+            Monleidor = System.IO.File.OpenText(TextBoxConfig0.Text)
+        Catch ex As Exception
+            Beep()
+            MsgBox("Error amb el fitxer de la base de dades de paraules.")
+            Exit Sub
+        End Try
         Dim Text, TextCerca, Linia, Colocacio() As String
         TResultats.Text = ""
         TextCerca = Trim(TCerca.Text)
@@ -16,8 +23,8 @@ Partial Public Class Form1
         Do While Monleidor.Peek() >= 0
             Linia = Monleidor.ReadLine()
             If RDe.Checked Then
-                ' Column 0 holds the German word and column 3 the Catalan one, so a line needs at
-                ' least four tab-separated fields for the Catalan and both-language modes.
+                ' Column 0 holds the German word and column 3 the Catalan one. In the Catalan and
+                ' both-language modes a line with fewer than four fields has an empty column 3.
                 Colocacio = Split(Linia, vbTab)
                 If CFlexibleCaracters.Checked Then
                     Text = flexibleDe(Colocacio(0))
@@ -27,6 +34,7 @@ Partial Public Class Form1
             End If
             If RCa.Checked Then
                 Colocacio = Split(Linia, vbTab)
+                If UBound(Colocacio) < 3 Then ReDim Preserve Colocacio(3)
                 If CFlexibleCaracters.Checked Then
                     Text = flexibleCa(Colocacio(3))
                 Else
@@ -35,11 +43,12 @@ Partial Public Class Form1
             End If
             If RTot.Checked Then
                 Colocacio = Split(Linia, vbTab)
+                If UBound(Colocacio) < 3 Then ReDim Preserve Colocacio(3)
                 If CFlexibleCaracters.Checked Then
                     Colocacio(0) = flexibleDe(Colocacio(0))
                     Colocacio(3) = flexibleCa(Colocacio(3))
                 End If
-                Text = Colocacio(0) & Keys.Tab & Colocacio(3)
+                Text = Colocacio(0) & vbTab & Colocacio(3)
             End If
 
             ' InStr gives the match position, so any nonzero result counts as a hit.

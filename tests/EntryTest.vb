@@ -42,7 +42,7 @@ Public Class EntryTest
     <Fact>
     Public Sub LeavingAWordFieldTakesItsArticleAndGuessesTheCategory()
         Open()
-        Dim german = {"die katze|Katze|die|Nom", "r baum|Baum|der|Nom", "pl. leute|Leute|pl.|Nom", "gehen|gehen||Verb", "schnell|schnell||"}
+        Dim german = {"die katze|Katze|die|Nom", "r baum|Baum|der|Nom", "pl. leute|Leute|pl.|Nom", "gehen|gehen||Verb", "schnell|schnell||", "k|k||"}
         Dim catalan = {"la casa|casa|la|", "els gats|gats|els|", "cantar|cantar||Verb", "ou|ou||"}
         For Each side In {(F.TextBox1, F.ListBoxDE, german), (F.TextBox3, F.ListBoxCA, catalan)}
             For Each typed In side.Item3
@@ -95,6 +95,10 @@ Public Class EntryTest
         Assert.Equal(before, File.ReadAllText(Words & ".tmp2.txt"))
         Assert.Equal("Baum der Nom arbre el groß alt", String.Join(" ", F.TextBox1.Text, F.ListBoxDE.Text, F.ListBoxCategoria.Text, F.TextBox3.Text, F.ListBoxCA.Text, F.TextBox2.Text, F.TextBox4.Text))
         Assert.Equal("Entrada recuperada", F.Label1.Text)
+
+        File.Delete(Words)
+        Click(F.BDesfer)
+        Assert.Equal({"Desfer:"}, Boxes)
     End Sub
 
     <Fact>
@@ -169,9 +173,15 @@ Public Class EntryTest
 
     <Fact>
     Public Sub CercaListsTheMatchingPairs()
-        Open(Card("Mädchen", "das", "noia", "la", 1), Card("Haus", "das", "casa", "la", 2, "Nom", "Gebäude"), Card("Lied", "das", "cançó", "la", 1, "Nom", "", "música"))
+        Open(Card("Mädchen", "das", "noia", "la", 1), "", "Tisch", Card("Haus", "das", "casa", "la", 2, "Nom", "Gebäude"), Card("Lied", "das", "cançó", "la", 1, "Nom", "", "música"))
         Assert.Equal("Nom" & vbTab & "la noia" & vbTab & "das Mädchen" & vbCrLf, Search("Maedchen", F.RDe))
         Assert.Equal("Nom" & vbTab & "das Lied" & vbTab & "la cançó (música)" & vbCrLf, Search("canco", F.RCa, True))
+        ' Short lines, as the Llistat tab can leave them, are searched with their missing fields empty.
+        Assert.Equal(vbTab & "Tisch" & vbTab & vbCrLf, Search("tisch", F.RTot))
+
+        File.Delete(Words)
+        Search("Haus", F.RDe)
+        Assert.Single(Boxes)
     End Sub
 
     <Fact>
