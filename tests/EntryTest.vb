@@ -203,7 +203,7 @@ Public Class EntryTest
         Open()
         Raise(F.LinkLabel1, "LinkClicked", New LinkLabelLinkClickedEventArgs(F.LinkLabel1.Links(0)))
         Dim waited = 0
-        Do Until File.Exists("explorer.log") OrElse waited > 100
+        Do Until File.Exists("explorer.log") AndAlso File.ReadAllText("explorer.log") <> "" OrElse waited > 100
             Threading.Thread.Sleep(100) : waited += 1
         Loop
         Assert.Equal("explorer: http://wordbook.example", File.ReadAllText("explorer.log").Trim())
