@@ -1,5 +1,16 @@
+Option Strict Off
+Option Explicit On
+Imports VB = Microsoft.VisualBasic
+Imports System.Drawing
+Imports System.Data.OleDb
+Imports System.Data.SqlClient
+
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
+
+#Region " Codi generat pel Disseny de Windows Forms "
+
+#End Region
 
 #Region " Windows Form Designer generated code "
 
