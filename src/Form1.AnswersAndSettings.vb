@@ -160,7 +160,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub BNo_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNo.Click
+    Private Sub BNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNo.Click
         If gTargetesTotal(gNivell) > 0 Then
             ' Level 1 is the bottom, so a wrong answer there changes nothing in the file.
             If gNivell <= 1 Then
@@ -188,7 +188,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         TabControl1.SelectedIndex = 3
 
     End Sub
@@ -311,7 +311,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub CheckBox3_CheckStateChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
+    Private Sub CheckBox3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         ' Both branches must stay exact inverses, because positions are shifted from where the
         ' controls currently are. The designer layout is therefore the unchecked layout.
         If CheckBox3.Checked = True Then
@@ -333,13 +333,13 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         'amagar el 3r panell
         Panel3.Visible = Not CheckBox1.Checked
 
     End Sub
 
-    Private Sub CheckBox2_CheckStateChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         'amagar el 4 panell
         Panel4.Visible = Not CheckBox2.Checked
 
@@ -349,7 +349,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub CheckBox4_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
+    Private Sub CheckBox4_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
         'Amagar el primer panell i pujar els altres:
         If CheckBox4.Checked = True Then
             Panel2.Top = Panel2.Top - 88
@@ -473,7 +473,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub targetes2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Sr As System.IO.StreamReader
 
         Try

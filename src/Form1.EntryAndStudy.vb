@@ -115,7 +115,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BGuardar.Click
+    Private Sub BGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BGuardar.Click
 
         ' CreateText truncates the file, so the edited text box, header line included, fully
         ' replaces the word file.
@@ -233,7 +233,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub BNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BBorrar.Click
+    Private Sub BBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BBorrar.Click
         EsborrarCamps()
         If CheckBox3.Checked Then
             TextBox1.Focus()
@@ -529,7 +529,7 @@ Partial Public Class Form1
     Private Sub Panel3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel3.Click, Label2.Click
         Panel3.Visible = False
     End Sub
-    Private Sub BNivell1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNivell1.Click
+    Private Sub BNivell1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BNivell1.Click
         gNivell = 1
         ' gDataNivell is indexed by level minus 1. The config is saved at once so the review time
         ' persists, and since the difference is taken right after Now, the label shows "(0)".
