@@ -518,11 +518,11 @@ Partial Public Class Form1
         End Try
 
         'Mostrar l'última actualització
-        LData1.Text = "(" & CStr(DateDiff(DateInterval.Day, gDataNivell(0), Now)) & ") " & Format(gDataNivell(0), "d-M-yy HH:mm")
-        LData2.Text = "(" & CStr(DateDiff(DateInterval.Day, gDataNivell(1), Now)) & ") " & Format(gDataNivell(1), "d-M-yy HH:mm")
-        LData3.Text = "(" & CStr(DateDiff(DateInterval.Day, gDataNivell(2), Now)) & ") " & Format(gDataNivell(2), "d-M-yy HH:mm")
-        LData4.Text = "(" & CStr(DateDiff(DateInterval.Day, gDataNivell(3), Now)) & ") " & Format(gDataNivell(3), "d-M-yy HH:mm")
-        LData5.Text = "(" & CStr(DateDiff(DateInterval.Day, gDataNivell(4), Now)) & ") " & Format(gDataNivell(4), "d-M-yy HH:mm")
+        LData1.Text = "(" & DateDiff(DateInterval.Day, gDataNivell(0), Now) & ") " & Format(gDataNivell(0), "d-M-yy HH:mm")
+        LData2.Text = "(" & DateDiff(DateInterval.Day, gDataNivell(1), Now) & ") " & Format(gDataNivell(1), "d-M-yy HH:mm")
+        LData3.Text = "(" & DateDiff(DateInterval.Day, gDataNivell(2), Now) & ") " & Format(gDataNivell(2), "d-M-yy HH:mm")
+        LData4.Text = "(" & DateDiff(DateInterval.Day, gDataNivell(3), Now) & ") " & Format(gDataNivell(3), "d-M-yy HH:mm")
+        LData5.Text = "(" & DateDiff(DateInterval.Day, gDataNivell(4), Now) & ") " & Format(gDataNivell(4), "d-M-yy HH:mm")
 
         'activar per defecte la primera entrada de dades:
         Label1.Text = "Introduiu nova entrada"
